@@ -36,6 +36,8 @@ Partial Public Class Main
     End Sub
 
     Private Sub Main_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' The tray icon leaves with the window; left to its finalizer, it fails at exit under Mono.
+        NotifyIcon1.Visible = False
         ' Application.Run() without a form, the minimized start, does not end when a window closes.
         Application.Exit()
     End Sub

@@ -111,5 +111,6 @@ Partial Public Class NorroNexTests
                      End Sub)
         Assert.True(shown)
         Assert.Equal(1, ticks)
+        Assert.False(frm.NotifyIcon1.Visible)
     End Sub
 End Class
