@@ -55,13 +55,13 @@ Public Class FPKConfigurator
     Private Sub SaveConfig()
         'serialize string array to xml in the startup directory
         Try
-            Dim output As FileStream = _
+            Using output As FileStream = _
                 New FileStream(originalDirectory & "\fpkconfig.xml", FileMode.Create)
 
-            Dim context As New StreamingContext(StreamingContextStates.File)
-            Dim soapFormat As New SoapFormatter(Nothing, context)
-            soapFormat.Serialize(output, FPK)
-            output.Close()
+                Dim context As New StreamingContext(StreamingContextStates.File)
+                Dim soapFormat As New SoapFormatter(Nothing, context)
+                soapFormat.Serialize(output, FPK)
+            End Using
         Catch e As Exception
             MessageBox.Show(e.Message)
         End Try
