@@ -269,7 +269,7 @@ Partial Public Class FPKConfiguratorWindow
 
     End Sub
 
-    Private Sub ckbPhone_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ckbMainMenu.CheckedChanged
+    Private Sub ckbMainMenu_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ckbMainMenu.CheckedChanged
         ' IsHotKey1 is written on every toggle, not on OK. Hot-key mode disables the main key's
         ' path picker but keeps whatever path is already in txtMainMenu.
         If ckbMainMenu.Checked = True Then
