@@ -18,11 +18,9 @@ Partial Public Class FPKConfiguratorWindow
     ''' </summary>
     Private Sub FillTextBoxes()
         'Fill in textboxes with paths for each of the variables in the array concerning the FPK (auto-load)
-        txtMainMenu.Text = Main.tempFPK(3)
-        ' Index 1 is the up key and index 0 the down key, matching VolUP and VolDown in the keys
-        ' enum. The main key is index 3.
-        txtUp.Text = Main.tempFPK(1)
-        txtDown.Text = Main.tempFPK(0)
+        txtMainMenu.Text = Main.tempFPK(keys.Main)
+        txtUp.Text = Main.tempFPK(keys.VolUP)
+        txtDown.Text = Main.tempFPK(keys.VolDown)
        
         ' An empty entry is replaced by placeholder text, so from here on the box holds that
         ' string rather than an empty one.
@@ -284,9 +282,9 @@ Partial Public Class FPKConfiguratorWindow
 	End Sub
 
     ''' <summary>
-    ''' These values are indexes into Main.tempFPK; FillTextBoxes reads 0, 1 and 3.
+    ''' These values are indexes into Main.tempFPK.
     ''' </summary>
-    Private Enum keys As Integer
+    Friend Enum keys As Integer
         VolDown = 0
         VolUP = 1
         Phone = 2

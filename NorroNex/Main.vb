@@ -45,10 +45,9 @@ Partial Public Class Main
     Private Sub cmdConfigureFPK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdConfigureFPK.Click
         Dim fpkWindow As New FPKConfiguratorWindow
         If fpkWindow.ShowDialog(Me) = DialogResult.OK Then
-            ' Indexes as in the keys enum: Main, VolUP and VolDown.
-            tempFPK(3) = KeyPath(fpkWindow.txtMainMenu)
-            tempFPK(1) = KeyPath(fpkWindow.txtUp)
-            tempFPK(0) = KeyPath(fpkWindow.txtDown)
+            tempFPK(FPKConfiguratorWindow.keys.Main) = KeyPath(fpkWindow.txtMainMenu)
+            tempFPK(FPKConfiguratorWindow.keys.VolUP) = KeyPath(fpkWindow.txtUp)
+            tempFPK(FPKConfiguratorWindow.keys.VolDown) = KeyPath(fpkWindow.txtDown)
             fpkConfig.SaveKeys(tempFPK)
             ' The dialog sets IsVolControl and IsHotKey1 as they are toggled.
             SaveRegistryValues()
