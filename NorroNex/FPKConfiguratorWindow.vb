@@ -101,12 +101,12 @@ Partial Public Class FPKConfiguratorWindow
         ' and button of one row, so hovering any of the three highlights the whole row. Moving
         ' between two controls of a row fires a Leave and then an Enter, so the row ends up
         ' highlighted again.
-        Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Label1.ForeColor = System.Drawing.Color.FromArgb(92, 255, 255)
         txtMainMenu.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         txtMainMenu.BackColor = System.Drawing.Color.DodgerBlue
-        txtMainMenu.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtMainMenu.ForeColor = System.Drawing.Color.FromArgb(255, 255, 192)
         cmdMainMenu.BackColor = System.Drawing.Color.DodgerBlue
-        cmdMainMenu.ForeColor = System.Drawing.Color.FromArgb(CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
+        cmdMainMenu.ForeColor = System.Drawing.Color.FromArgb(244, 244, 244)
         ' Each row shows its own key picture, and every Leave puts back ftp_option, the designer's
         ' starting image.
         PictureBox1.Image = My.Resources.FPKImages.fpk11
@@ -118,20 +118,20 @@ Partial Public Class FPKConfiguratorWindow
         Label1.ForeColor = System.Drawing.Color.White
         txtMainMenu.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         txtMainMenu.BackColor = System.Drawing.Color.AliceBlue
-        txtMainMenu.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        cmdMainMenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(212, Byte), Integer), CType(CType(229, Byte), Integer))
+        txtMainMenu.ForeColor = System.Drawing.Color.FromArgb(0, 0, 192)
+        cmdMainMenu.BackColor = System.Drawing.Color.FromArgb(204, 212, 229)
         cmdMainMenu.ForeColor = System.Drawing.Color.Navy
         PictureBox1.Image = My.Resources.FPKImages.ftp_option
     End Sub
 
 
     Private Sub GroupUp_MouseEnter()
-        Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Label4.ForeColor = System.Drawing.Color.FromArgb(92, 255, 255)
         txtUp.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         txtUp.BackColor = System.Drawing.Color.DodgerBlue
-        txtUp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtUp.ForeColor = System.Drawing.Color.FromArgb(255, 255, 192)
         cmdUp.BackColor = System.Drawing.Color.DodgerBlue
-        cmdUp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
+        cmdUp.ForeColor = System.Drawing.Color.FromArgb(244, 244, 244)
         PictureBox1.Image = My.Resources.FPKImages.fpk0
     End Sub
 
@@ -139,20 +139,20 @@ Partial Public Class FPKConfiguratorWindow
         Label4.ForeColor = System.Drawing.Color.White
         txtUp.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         txtUp.BackColor = System.Drawing.Color.AliceBlue
-        txtUp.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        cmdUp.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(212, Byte), Integer), CType(CType(229, Byte), Integer))
+        txtUp.ForeColor = System.Drawing.Color.FromArgb(0, 0, 192)
+        cmdUp.BackColor = System.Drawing.Color.FromArgb(204, 212, 229)
         cmdUp.ForeColor = System.Drawing.Color.Navy
         PictureBox1.Image = My.Resources.FPKImages.ftp_option
     End Sub
 
 
     Private Sub GroupDown_MouseEnter()
-        Label6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Label6.ForeColor = System.Drawing.Color.FromArgb(92, 255, 255)
         txtDown.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         txtDown.BackColor = System.Drawing.Color.DodgerBlue
-        txtDown.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtDown.ForeColor = System.Drawing.Color.FromArgb(255, 255, 192)
         cmdDown.BackColor = System.Drawing.Color.DodgerBlue
-        cmdDown.ForeColor = System.Drawing.Color.FromArgb(CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer), CType(CType(244, Byte), Integer))
+        cmdDown.ForeColor = System.Drawing.Color.FromArgb(244, 244, 244)
         PictureBox1.Image = My.Resources.FPKImages.fpk21
     End Sub
 
@@ -160,9 +160,9 @@ Partial Public Class FPKConfiguratorWindow
         Label6.ForeColor = System.Drawing.Color.White
         txtDown.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         txtDown.BackColor = System.Drawing.Color.AliceBlue
-        txtDown.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        txtDown.ForeColor = System.Drawing.Color.FromArgb(0, 0, 192)
 
-        cmdDown.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(212, Byte), Integer), CType(CType(229, Byte), Integer))
+        cmdDown.BackColor = System.Drawing.Color.FromArgb(204, 212, 229)
         cmdDown.ForeColor = System.Drawing.Color.Navy
         PictureBox1.Image = My.Resources.FPKImages.ftp_option
     End Sub
